@@ -232,6 +232,18 @@ Public Class HLSPalette
         If e.Button = MouseButtons.Left Then MouseOnPalette(e)
     End Sub
     '----------------------------------------------------------------------------------------
+    Private Sub MouseOnPalette(ByVal e As MouseEventArgs)
+
+        ' The point under the mouse, kept inside the 360 by 360 palette, picks the colour drawn there
+        Dim XY As New Point(Math.Min(Math.Max(e.X, 0), 359), Math.Min(Math.Max(e.Y, 0), 359))
+        Dim bmp As Bitmap = Me.MainImage.BackgroundImage
+        NewColour(bmp.GetPixel(XY.X, XY.Y))
+
+        ' The crosshair stays on the point itself rather than the one worked out from the colour
+        Crosshair = XY
+        Draw_Crosshair(Crosshair)
+    End Sub
+    '----------------------------------------------------------------------------------------
     Private Sub MainImage_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MainImage.MouseUp
 
         ' Redraws the crosshair in the right location when all led buttons are released
