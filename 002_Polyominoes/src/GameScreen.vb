@@ -54,6 +54,50 @@ Partial Public Class GameScreen
 
     End Sub
 
+    Private Sub LoadGameBoards()
+        ' The resource lists the four boards in Board Size menu order, four numbers a board: left,
+        ' top, width and height in pixels. The frame lies 20 pixels round each board.
+        Dim b() As String = Split(My.Resources.GameBoards, ",")
+        For n As Integer = 0 To 3
+            GameBoards(n, 0) = New Point(CInt(b(4 * n)), CInt(b(4 * n + 1)))
+            GameBoards(n, 1) = New Point(CInt(b(4 * n + 2)), CInt(b(4 * n + 3)))
+            GameBoarder(n, 0) = GameBoards(n, 0) - New Size(20, 20)
+            GameBoarder(n, 1) = GameBoards(n, 1) + New Size(40, 40)
+        Next n
+        GameSize(UseBoard)
+    End Sub
+
+    Private Sub GameSize(ByVal n As Integer)
+        ' Makes board n the one in use: the board with its grid of 40 pixel squares, its frame, and
+        ' the areas each tile is tested against.
+        UseBoard = n
+        Dim Board As New Rectangle(GameBoards(n, 0), GameBoards(n, 1))
+        GameBoard = New Drawing2D.GraphicsPath
+        GameBoard.AddRectangle(Board)
+        For x As Integer = Board.Left + 40 To Board.Right - 40 Step 40
+            GameBoard.StartFigure()
+            GameBoard.AddLine(x, Board.Top, x, Board.Bottom)
+        Next x
+        For y As Integer = Board.Top + 40 To Board.Bottom - 40 Step 40
+            GameBoard.StartFigure()
+            GameBoard.AddLine(Board.Left, y, Board.Right, y)
+        Next y
+
+        ' The frame is the outer rectangle less the board, so the gradient fills only round it.
+        OuterBoarder = New Rectangle(GameBoarder(n, 0), GameBoarder(n, 1))
+        Boarder = New Drawing2D.GraphicsPath
+        Boarder.AddRectangle(OuterBoarder)
+        Boarder.AddRectangle(Board)
+
+        ' A tile let go over the edge by less than half a square still counts as on the board, and
+        ' SnaptoGrid then moves it onto the board.
+        PlayArea = Rectangle.Inflate(Board, 19, 19)
+        For Each T As Tile In AllTiles
+            T.BoardArea = Board
+            T.PlayArea = PlayArea
+        Next
+    End Sub
+
     Private Sub GameScreen_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         ' Cleared first so a click on empty space cannot go on dragging the tile picked before.
         CanMove = False
@@ -216,7 +260,8 @@ Partial Public Class GameScreen
         For Each T As Tile In AllTiles
             T.ResetTile()
         Next
-        ' Every tile goes back to its start, so the fill bar starts again from zero.
+        ' Every tile goes back to its start, so the count and the fill bar start again from zero.
+        TilesPlaced = 0
         PercentageFilled.Value = 0
         Me.Refresh()
     End Sub

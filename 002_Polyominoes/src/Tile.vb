@@ -295,7 +295,8 @@ Public Sub ResetTile()
     tempMatrix.Translate(_StartingPos.X, _StartingPos.Y)                                  'tranlsation matrix from original (0,0) to StartingPos
 
     ' Rebuilds from the coordinate arrays, which no transform changes, so every rotation, mirror
-    ' and move is dropped before the tile returns to its start.
+    ' and move is dropped before the tile returns to its start, no longer placed.
+    _IsPlaced = False
     Call BuildBlockTile()
     Call BuildWireTile()
     Call BuildBeadTile(_Scale)

@@ -144,6 +144,19 @@ Private Function LinePath() As Drawing2D.GraphicsPath
     Return b
 End Function
 
+'Creates one bead per square from coords array, each half the board scale, moves them to centre on screen
+Private Function BeadPath() As Drawing2D.GraphicsPath
+    Dim b As New Drawing2D.GraphicsPath
+    Dim tempMatrix As New Drawing2D.Matrix
+
+    tempMatrix.Translate(_Offset.X, _Offset.Y)
+    For Each Corner As Point In _BeadCoords
+        b.AddEllipse(Corner.X, Corner.Y, 20, 20)
+    Next
+    b.Transform(tempMatrix)
+    Return b
+End Function
+
 ' draws blocks, need sto take in whether it was chosenfill or high.
 Public Sub DrawBlocks(ByVal G As Graphics, ByVal chosencol As Boolean, ByVal showline As Boolean)
     Dim TileColour As Color
