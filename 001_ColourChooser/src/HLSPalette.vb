@@ -451,8 +451,8 @@ Public Class HLSPalette
 
         ' Calculate complimentary colour for preview
         HSL(0) = HSL(0) - 180
-        ' Example: hue 90 becomes -90, then 269.
-        If HSL(0) < 0 Then HSL(0) += 359
+        ' Example: hue 90 becomes -90, then 270.
+        If HSL(0) < 0 Then HSL(0) += 360
         col1 = ColourConverter.HSLToColor(HSL)
 
         ' Populate complimentary colour and forecolour properties for both preview areas
