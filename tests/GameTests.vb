@@ -183,10 +183,10 @@ Public Class GameTests
         Next
         Assert.Equal(New Size(120, 120), Bounds(Tile("T")).Size)
         Assert.Equal(0, Filled())
-        ' Picking up a tile that was placed before the restore takes nothing off.
-        Drag(Tile("Z"), 0, 20)
-        Assert.Equal(0, Filled())
+        ' From now on only tiles placed again count: picking up one placed before takes nothing off.
         DragTo(Tile("F"), 0, 0)
+        Assert.Equal(5, Filled())
+        Drag(Tile("Z"), 0, 20)
         Assert.Equal(5, Filled())
     End Sub
 
