@@ -58,8 +58,7 @@ Public Class ColoursTests
     ' The colour drawn on the tile's button in its first square, by default in the middle.
     Function Preview(ByVal name As String, Optional ByVal within As Integer = 10) As Color
         Dim b As Button = Member(Dialog, name)
-        Dim bmp As New Bitmap(b.Width, b.Height)
-        b.DrawToBitmap(bmp, New Rectangle(Point.Empty, b.Size))
+        Dim bmp As Bitmap = Drawn(b)
         Dim Square As Point = Tile(name).Beadcoords(0)
         Return bmp.GetPixel(Edit(name).Offset.X + Square.X \ 2 + within, Edit(name).Offset.Y + Square.Y \ 2 + within)
     End Function
@@ -98,11 +97,7 @@ Public Class ColoursTests
 
         ' The outline runs along the tile's first square's top edge.
         Dim b As Button = Member(Dialog, "I")
-        Dim Edge = Function()
-                       Dim bmp As New Bitmap(b.Width, b.Height)
-                       b.DrawToBitmap(bmp, New Rectangle(Point.Empty, b.Size))
-                       Return bmp.GetPixel(Edit("I").Offset.X + 10, Edit("I").Offset.Y)
-                   End Function
+        Dim Edge = Function() Drawn(b).GetPixel(Edit("I").Offset.X + 10, Edit("I").Offset.Y)
         Assert.Equal(Line.ToArgb, Edge().ToArgb)
         Member(Dialog, "ShowLine").Checked = False
         Assert.NotEqual(Line.ToArgb, Edge().ToArgb)

@@ -97,9 +97,7 @@ Public MustInherit Class GameStarted
     End Sub
 
     Protected Function Screen() As Bitmap
-        Dim bmp As New Bitmap(Game.ClientSize.Width, Game.ClientSize.Height)
-        Game.DrawToBitmap(bmp, New Rectangle(Point.Empty, Game.ClientSize))
-        Return bmp
+        Return Drawn(Game)
     End Function
 
 End Class

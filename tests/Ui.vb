@@ -22,10 +22,6 @@ Module Ui
         Loop
     End Function
 
-    Sub SetMember(ByVal obj As Object, ByVal name As String, ByVal value As Object)
-        obj.GetType().GetField(name, Hidden).SetValue(obj, value)
-    End Sub
-
     ' Calls a private method of the program's classes.
     Function Calls(ByVal obj As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
         Return obj.GetType().GetMethod(name, Hidden).Invoke(obj, args)
@@ -85,6 +81,13 @@ Module Ui
         action()
         Clock.Stop()
         Return Seen
+    End Function
+
+    ' What the control paints, as the screen would show it.
+    Function Drawn(ByVal ctl As Control) As Bitmap
+        Dim bmp As New Bitmap(ctl.ClientSize.Width, ctl.ClientSize.Height)
+        ctl.DrawToBitmap(bmp, New Rectangle(Point.Empty, ctl.ClientSize))
+        Return bmp
     End Function
 
     Function OpenForm(Of T As Form)() As T
