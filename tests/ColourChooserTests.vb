@@ -107,6 +107,21 @@ Public Class ColourChooserTests
         Assert.Equal(Color.Lime.ToArgb, Part("Preview").BackColor.ToArgb)
         Assert.Equal(Color.Magenta.ToArgb, Part("CompPreview").BackColor.ToArgb)
         Assert.Equal("0 255 0 120 100.00% 50.00% 120 100.00% 100.00%", Readout())
+
+        ' A red with a trace of blue, hue 359.76, sits in the palette's last column.
+        Palette.Colour = Color.FromArgb(255, 0, 1)
+        WaitForReport()
+        Assert.Equal(New Point(359, 0), Member(Palette, "Crosshair"))
+        Assert.Equal(Color.Red.ToArgb, Reported.ToArgb)
+
+        ' A colour set while the redraws for another still run is the one drawn and reported.
+        Palette.Colour = Color.Lime
+        Palette.Colour = Color.Navy
+        Assert.True(WaitFor(Function() Not Member(Palette, "DrawMainPalette").IsBusy And Not Member(Palette, "DrawZBar").IsBusy))
+        Assert.Equal(Color.Navy.ToArgb, Palette.Colour.ToArgb)
+        Assert.Equal(Color.Navy.ToArgb, Reported.ToArgb)
+        Dim Bar As Bitmap = Part("ZImage").BackgroundImage
+        Assert.Equal(240, CInt(Bar.GetPixel(25, 179).GetHue()))
     End Sub
 
     <Fact>

@@ -74,6 +74,12 @@ Public Class HLSPalette
     ''' A drag moves the slider only when the press started on the handle.
     ''' </summary>
     Dim OnCursor As Boolean = False
+    ''' <summary>
+    ''' The newest redraw asked for while the palette or bar worker was busy. The worker's
+    ''' completion starts it, so the last colour asked for is the one drawn.
+    ''' </summary>
+    Dim PalettePending As Double() = Nothing
+    Dim ZBarPending As Double() = Nothing
 
     '----------------------------------------------------------------------------------------
     Private Sub HLSPalette_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -131,6 +137,8 @@ Public Class HLSPalette
                 Dim gbrush As System.Drawing.Drawing2D.LinearGradientBrush = New System.Drawing.Drawing2D.LinearGradientBrush(New Point(i, 0), New Point(i, 360), ColourConverter.HSLToColor({359 - i, 1.0, HSL(2)}), ColourConverter.HSLToColor({359 - i, 0.0, HSL(2)}))
                 Dim gpen As Pen = New Pen(gbrush)
                 g.DrawLine(gpen, New Point(i, 0), New Point(i, 360))
+                gbrush.Dispose()
+                gpen.Dispose()
             Next
         End Using
 
@@ -178,6 +186,7 @@ Public Class HLSPalette
 
             ' Paint the gradient
             g.FillRectangle(lgbLinear, rect)
+            lgbLinear.Dispose()
         End Using
 
         If Not IsNothing(Me.ZImage.BackgroundImage) Then
@@ -221,6 +230,7 @@ Public Class HLSPalette
         If e.Button = MouseButtons.Left Then
             Dim bmp As Bitmap
             bmp = New Bitmap(360, 360)
+            If Not IsNothing(Me.MainImage.Image) Then Me.MainImage.Image.Dispose()
             Me.MainImage.Image = bmp
             MouseOnPalette(e)
         End If
@@ -290,10 +300,9 @@ Public Class HLSPalette
                 'Update background
                 Dim col2 As Double() = ColourConverter.ColorToHSL(col)
 
-                ' If a redraw is already running, this lightness change is dropped rather than
-                ' queued, and a later mouse move starts the next one. The worker uses only HSL(2)
-                ' of the argument.
-                If Not DrawMainPalette.IsBusy Then DrawMainPalette.RunWorkerAsync(col2)
+                ' If a redraw is already running, this lightness is kept and drawn when it
+                ' finishes. The worker uses only HSL(2) of the argument.
+                If Not DrawMainPalette.IsBusy Then DrawMainPalette.RunWorkerAsync(col2) Else PalettePending = col2
 
             Else
                 ' If the mouse has gone outside the z bar, set OnCursor to false
@@ -381,8 +390,8 @@ Public Class HLSPalette
         Dim HSL() As Double = ColourConverter.ColorToHSL(col)
 
         ' Column i of the palette shows hue 359 - i, so this is the inverse. Example: hue 120
-        ' gives x 239.
-        Dim X As Integer = CInt(359 - HSL(0))
+        ' gives x 239. A hue above 359.5 rounds to -1, which wraps round to the last column, 359.
+        Dim X As Integer = (CInt(359 - HSL(0)) + 360) Mod 360
         ' Saturation 1 is the top row and 0 the bottom. Example: saturation 0.25 gives
         ' CInt(269.25) = 269.
         Dim Y As Integer = CInt(359 - 359 * HSL(1))
@@ -402,9 +411,9 @@ Public Class HLSPalette
         SliderLocation = SliderPositionfromLightness(col)
         Crosshair = XYfromHueSaturation(col)
 
-        ' Update the palette if it isn't busy
-        If Not Me.DrawMainPalette.IsBusy Then Me.DrawMainPalette.RunWorkerAsync(HSL)
-        If Not Me.DrawZBar.IsBusy Then Me.DrawZBar.RunWorkerAsync(HSL)
+        ' Update the palette and bar, or have a running redraw start this one when it finishes
+        If Not Me.DrawMainPalette.IsBusy Then Me.DrawMainPalette.RunWorkerAsync(HSL) Else PalettePending = HSL
+        If Not Me.DrawZBar.IsBusy Then Me.DrawZBar.RunWorkerAsync(HSL) Else ZBarPending = HSL
 
         'Redraw crosshair and slider
         Draw_Slider(SliderLocation)
@@ -532,8 +541,10 @@ Public Class HLSPalette
 
             ' These bars paint the parent's colour over the strips above and below the centred
             ' bar, so slider ends pushed past the bar look clipped.
-            g.FillRectangle(New SolidBrush(backcolour), r1) ' Paint a "hide" bar from above
-            g.FillRectangle(New SolidBrush(backcolour), r2) ' Paint a "hide" bar from below
+            Dim HideBrush As New SolidBrush(backcolour)
+            g.FillRectangle(HideBrush, r1) ' Paint a "hide" bar from above
+            g.FillRectangle(HideBrush, r2) ' Paint a "hide" bar from below
+            HideBrush.Dispose()
 
         End Using
 
@@ -614,6 +625,8 @@ Public Class HLSPalette
             ' The previous background is disposed first so each redraw does not leave a bitmap
             ' behind.
             Me.MainImage.BackgroundImage = e.Result
+            ' A redraw asked for while this one ran starts now, so the newest lightness is drawn last.
+            If Not IsNothing(PalettePending) Then DrawMainPalette.RunWorkerAsync(PalettePending) : PalettePending = Nothing
 
             '********************************************************************************************
             ' Draw crosshair at the right point
@@ -677,6 +690,7 @@ Public Class HLSPalette
 
             ' Paint the gradient
             g.FillRectangle(lgbLinear, rect)
+            lgbLinear.Dispose()
 
         End Using
 
@@ -700,6 +714,7 @@ Public Class HLSPalette
             End If
             ' Replace the ZImage with the new one generated by our backgroundworker
             Me.ZImage.BackgroundImage = e.Result
+            If Not IsNothing(ZBarPending) Then DrawZBar.RunWorkerAsync(ZBarPending) : ZBarPending = Nothing
         End If
     End Sub
 
