@@ -30,6 +30,7 @@ Partial Public Class GameScreen
 
         Dim TileNames() As String = Split(My.Resources.TileNames, ",")
         Style = My.Settings.Style
+        DrawOutline.Checked = My.Settings.Outline
         Dim ts() As String
 
         For r As Integer = 0 To UBound(TileNames)
@@ -48,6 +49,10 @@ Partial Public Class GameScreen
         ' These texts match the default UseBoard of 3, the 6 x 10 board.
         ChosenBoard.Text = "6 x 10"
         Solutions.Text = "2339"
+        ' The saved board size, named as its menu item's text, is then chosen as the menu would.
+        For Each Item As ToolStripItem In BoardSize.DropDownItems
+            If Item.Text = My.Settings.Boardsize Then Item.PerformClick()
+        Next
         Me.Refresh()
         ' A freshly loaded game has nothing unsaved, so closing does not ask.
         OKtoClose = True
@@ -304,6 +309,7 @@ Partial Public Class GameScreen
         For Each u As Tile In AllTiles
             u.Style = Style
         Next
+        OKtoClose = False
         Me.Refresh()
     End Sub
 
@@ -364,7 +370,9 @@ Partial Public Class GameScreen
 
     Private Sub GameScreen_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim g As Graphics = e.Graphics
-        g.FillPath(New Drawing2D.LinearGradientBrush(OuterBoarder, Color.AliceBlue, Color.DimGray, 60.0F), Boarder)
+        Dim BoarderBrush As New Drawing2D.LinearGradientBrush(OuterBoarder, Color.AliceBlue, Color.DimGray, 60.0F)
+        g.FillPath(BoarderBrush, Boarder)
+        BoarderBrush.Dispose()
         ' Row 0 of GameBoards holds the board corner and row 1 its width and height. The frame
         ' sits one pixel outside on every side.
         g.DrawRectangle(Pens.Black, GameBoards(UseBoard, 0).X - 1, GameBoards(UseBoard, 0).Y - 1, GameBoards(UseBoard, 1).X + 2, GameBoards(UseBoard, 1).Y + 2)

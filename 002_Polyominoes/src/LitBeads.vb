@@ -30,6 +30,7 @@ Public Class LitBeads
         Dim startIndex As Integer
         ' Exactly five subpaths are taken, one per ellipse added in New.
         For idx = 0 To 4
+            If Not IsNothing(Beads(idx)) Then Beads(idx).Dispose()
             Beads(idx) = New Drawing2D.GraphicsPath
         Next
         gpi.Rewind()
@@ -38,6 +39,7 @@ Public Class LitBeads
         startIndex = gpi.NextSubpath(Beads(2), Path)
         startIndex = gpi.NextSubpath(Beads(3), Path)
         startIndex = gpi.NextSubpath(Beads(4), Path)
+        gpi.Dispose()
     End Sub
 
     Private Sub GetBrushCenters()

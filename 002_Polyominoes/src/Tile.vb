@@ -272,6 +272,7 @@ End Sub
 'Return Value:  NA
 Private Sub TransformTiles(ByVal m As Drawing2D.Matrix)
 
+    _BlockRegion.Dispose()
     _BlockRegion = Nothing
     ' Each matrix is applied to the current paths, so moves compose: two calls translating by 10
     ' leave the tile 20 away. The region is rebuilt from the moved path. _BlockRectangles and
@@ -457,6 +458,7 @@ Private Sub Animate_Reflect(ByVal Axis As Integer, ByVal mp As Point)
 
         ' Each frame starts from a fresh clone of the unmoved copy, because TransformTiles
         ' composes onto the current path. Without this the squashes would multiply frame by frame.
+        _BlockPath.Dispose() : _WirePath.Dispose() : Beads.BeadPath.Dispose()
         _BlockPath = FtoL_BlockPath.Clone
         _WirePath = FtoL_WirePath.Clone
         Beads.BeadPath = FtoL_BeadPaths.Clone
@@ -464,6 +466,7 @@ Private Sub Animate_Reflect(ByVal Axis As Integer, ByVal mp As Point)
         GameScreen.Refresh()                                                    'refresh area to draw next shape
     Next
 
+    _BlockPath.Dispose()
     _BlockPath = TtoF_BlockPath.Clone                                           'switches to reflected tile
     ' Unfolds the mirrored copy from 0.04 back up to exactly 1.00 for both step sizes, since 4 +
     ' 24*4 and 4 + 12*8 both reach 100. The tile therefore ends as the plain reflection. A step
@@ -477,6 +480,7 @@ Private Sub Animate_Reflect(ByVal Axis As Integer, ByVal mp As Point)
             tempMatrix = New Drawing2D.Matrix(1.0F, 0.0F, 0.0F, r, 0.0F, mp.Y * (1.0F - r))
         End If
 
+        _BlockPath.Dispose() : _WirePath.Dispose() : Beads.BeadPath.Dispose()
         _BlockPath = TtoF_BlockPath.Clone
         _WirePath = TtoF_WirePath.Clone
         Beads.BeadPath = TtoF_BeadPaths.Clone
@@ -553,7 +557,8 @@ Private Function GetRectangles() As RectangleF()
     region = _BlockRegion.Clone
     region.Transform(tempmatrix)
 
-    Return region.GetRegionScans(New Drawing2D.Matrix)
+    GetRectangles = region.GetRegionScans(New Drawing2D.Matrix)
+    region.Dispose()
 
 End Function
 
@@ -594,7 +599,9 @@ Public Sub DrawMe(ByVal G As Graphics, ByVal style As String)
     ' draws tiles onto board based on which style is selected. 
     Select Case style
         Case "Block"
-            G.FillPath(New SolidBrush(TileColour), _BlockPath)                          'Fill Tiles with solid colours
+            Dim ColouredBrush As New SolidBrush(TileColour)
+            G.FillPath(ColouredBrush, _BlockPath)                                       'Fill Tiles with solid colours
+            ColouredBrush.Dispose()
             If _ShowOutline = True Then
                 Dim ColouredPen As New Pen(_LineColour)
                 G.DrawPath(ColouredPen, _BlockPath)

@@ -128,6 +128,7 @@ Private Function BlockPath() As Drawing2D.GraphicsPath
     tempMatrix.Translate(_Offset.X, _Offset.Y)                  'translation matrix from original to StartingPos
     b.AddPolygon(_BlockCoords)
     b.Transform(tempMatrix)
+    tempMatrix.Dispose()
     Return b
 End Function
 
@@ -141,6 +142,7 @@ Private Function LinePath() As Drawing2D.GraphicsPath
     ' uses.
     b.AddLines(_LineCoords)
     b.Transform(tempMatrix)
+    tempMatrix.Dispose()
     Return b
 End Function
 
@@ -154,6 +156,7 @@ Private Function BeadPath() As Drawing2D.GraphicsPath
         b.AddEllipse(Corner.X, Corner.Y, 20, 20)
     Next
     b.Transform(tempMatrix)
+    tempMatrix.Dispose()
     Return b
 End Function
 
@@ -164,12 +167,15 @@ Public Sub DrawBlocks(ByVal G As Graphics, ByVal chosencol As Boolean, ByVal sho
     ' True draws with the edited fill colour, False with the edited highlight.
     TileColour = CType(IIf(chosencol = True, _NewFill, _NewHigh), Color)
 
-    G.FillPath(New SolidBrush(TileColour), b)
+    Dim TileBrush As New SolidBrush(TileColour)
+    G.FillPath(TileBrush, b)
+    TileBrush.Dispose()
     If showline Then
         Dim e As New Pen(_NewLine)
         G.DrawPath(e, b)  ' outline tiles
         e.Dispose()
     End If
+    b.Dispose()
 End Sub
 
 Public Sub DrawLines(ByVal G As Graphics)
@@ -178,6 +184,7 @@ Public Sub DrawLines(ByVal G As Graphics)
     Dim e As New Pen(_NewLine)
     G.DrawPath(e, b)
     e.Dispose()
+    b.Dispose()
 End Sub
 
 Public Sub DrawBeads(ByVal G As Graphics, ByVal ChosenCol As Boolean, ByVal showline As Boolean)
@@ -224,6 +231,7 @@ Private Sub GetSubPaths()
     ' set up Gps for Each bead
     For x As Integer = 0 To 4
         ' New paths on every call, so earlier beads never carry over.
+        If Not IsNothing(Beads(x)) Then Beads(x).Dispose()
         Beads(x) = New Drawing2D.GraphicsPath
     Next
 
@@ -235,6 +243,7 @@ Private Sub GetSubPaths()
     GetNextSubPath = MatrixCharArrays.NextSubpath(Beads(2), LastFit)                        'get third bead path
     GetNextSubPath = MatrixCharArrays.NextSubpath(Beads(3), LastFit)                        '4th bead path
     GetNextSubPath = MatrixCharArrays.NextSubpath(Beads(4), LastFit)                        '5th bead Path.
+    MatrixCharArrays.Dispose() : TempGP.Dispose()
 End Sub
 
 'returns Points id where bead widest points meet, makes the glare on beads come from same direction
