@@ -25,20 +25,20 @@ Public Class LitBeads
     End Sub
 
     Private Sub GetSubPaths()
-        Dim Path As Boolean
+        Dim IsClosed As Boolean
         Dim gpi As Drawing2D.GraphicsPathIterator = New Drawing2D.GraphicsPathIterator(BeadPath)
-        Dim startIndex As Integer
+        Dim PointCount As Integer
         ' Exactly five subpaths are taken, one per ellipse added in New.
         For idx = 0 To 4
             If Not IsNothing(Beads(idx)) Then Beads(idx).Dispose()
             Beads(idx) = New Drawing2D.GraphicsPath
         Next
         gpi.Rewind()
-        startIndex = gpi.NextSubpath(Beads(0), Path)
-        startIndex = gpi.NextSubpath(Beads(1), Path)
-        startIndex = gpi.NextSubpath(Beads(2), Path)
-        startIndex = gpi.NextSubpath(Beads(3), Path)
-        startIndex = gpi.NextSubpath(Beads(4), Path)
+        PointCount = gpi.NextSubpath(Beads(0), IsClosed)
+        PointCount = gpi.NextSubpath(Beads(1), IsClosed)
+        PointCount = gpi.NextSubpath(Beads(2), IsClosed)
+        PointCount = gpi.NextSubpath(Beads(3), IsClosed)
+        PointCount = gpi.NextSubpath(Beads(4), IsClosed)
         gpi.Dispose()
     End Sub
 

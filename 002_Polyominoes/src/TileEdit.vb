@@ -225,8 +225,8 @@ End Sub
 Private Sub GetSubPaths()
 
     Dim TempGP As Drawing2D.GraphicsPath = BeadPath()
-    Dim LastFit As Boolean
-    Dim MatrixCharArrays As New Drawing2D.GraphicsPathIterator(TempGP)
+    Dim IsClosed As Boolean
+    Dim PathIterator As New Drawing2D.GraphicsPathIterator(TempGP)
 
     ' set up Gps for Each bead
     For x As Integer = 0 To 4
@@ -236,14 +236,14 @@ Private Sub GetSubPaths()
     Next
 
     'split paths into each bead
-    MatrixCharArrays.Rewind()
+    PathIterator.Rewind()
     ' Assumes the bead path holds at least five figures, taken in order, one per bead.
-    Dim GetNextSubPath As Integer = MatrixCharArrays.NextSubpath(Beads(0), LastFit)         'get first bead path!
-    GetNextSubPath = MatrixCharArrays.NextSubpath(Beads(1), LastFit)                        'get Second Bead Path!
-    GetNextSubPath = MatrixCharArrays.NextSubpath(Beads(2), LastFit)                        'get third bead path
-    GetNextSubPath = MatrixCharArrays.NextSubpath(Beads(3), LastFit)                        '4th bead path
-    GetNextSubPath = MatrixCharArrays.NextSubpath(Beads(4), LastFit)                        '5th bead Path.
-    MatrixCharArrays.Dispose() : TempGP.Dispose()
+    Dim PointCount As Integer = PathIterator.NextSubpath(Beads(0), IsClosed)         'get first bead path!
+    PointCount = PathIterator.NextSubpath(Beads(1), IsClosed)                        'get Second Bead Path!
+    PointCount = PathIterator.NextSubpath(Beads(2), IsClosed)                        'get third bead path
+    PointCount = PathIterator.NextSubpath(Beads(3), IsClosed)                        '4th bead path
+    PointCount = PathIterator.NextSubpath(Beads(4), IsClosed)                        '5th bead Path.
+    PathIterator.Dispose() : TempGP.Dispose()
 End Sub
 
 'returns Points id where bead widest points meet, makes the glare on beads come from same direction
