@@ -20,7 +20,7 @@ Private _IsSelected As Boolean                          'true when tile is selec
 Private _IsPlaced As Boolean
 Private _Style As String
 Private _BoardArea As RectangleF
-Private _PLayArea As RectangleF
+Private _PlayArea As RectangleF
 
 Public Property Name() As String
     Get
@@ -134,7 +134,7 @@ Public WriteOnly Property BoardArea() As RectangleF
 End Property
 Public WriteOnly Property PlayArea() As RectangleF
     Set(value As RectangleF)
-        _PLayArea = value
+        _PlayArea = value
     End Set
 End Property
 
@@ -500,7 +500,7 @@ End Sub
 Public Function TileIsOnBoard() As Boolean
     ' The whole bounds must lie inside the play area, and edges touching count as inside. The
     ' bounds come from the last DrawMe.
-    If _PLayArea.Contains(_BlockBounds) Then
+    If _PlayArea.Contains(_BlockBounds) Then
         ' On success _BlockRectangles is replaced by the snapped landing rectangles. IsOnOtherTile
         ' then tests where the tile would drop rather than where it is drawn.
         _BlockRectangles = GetRectangles()
