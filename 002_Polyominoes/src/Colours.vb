@@ -9,7 +9,7 @@ Public Class Colours
     Dim LineColour() As Color
     Dim TheTiles As New Collection
     Dim EditTiles As New Collection
-    Dim Style As String = "BlocK"
+    Dim Style As String = "Block"
     Dim TileToEdit As String
     Dim ColourToChange As String = "Fill"
     Dim ColChange As Boolean = True
