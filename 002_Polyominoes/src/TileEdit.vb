@@ -204,7 +204,7 @@ Public Sub DrawBeads(ByVal G As Graphics, ByVal ChosenCol As Boolean, ByVal show
     For i As Integer = 0 To 4
         BeadGradient = New Drawing2D.PathGradientBrush(Beads(i))        ' PathGradientBrush is very usful when drawing objects as it sets the brush to the shape of the object it is drawing!
         ' _BrushCenter must have been refilled by GetBrushCenters for this frame's beads.
-        BeadGradient.CenterPoint = CType(_BrushCenter(i), PointF)
+        BeadGradient.CenterPoint = _BrushCenter(i)
         BeadGradient.CenterColor = BeadColor
         BeadGradient.SurroundColors = {TileColour}      ' nice trick to see how this works is use just SurrondColors instead of centre colour!
         BeadGradient.Blend = Tileblend
