@@ -298,11 +298,11 @@ Public Class HLSPalette
                 col = GetZBarData(SliderLocation)
 
                 'Update background
-                Dim col2 As Double() = ColourConverter.ColorToHSL(col)
+                Dim HSL As Double() = ColourConverter.ColorToHSL(col)
 
                 ' If a redraw is already running, this lightness is kept and drawn when it
                 ' finishes. The worker uses only HSL(2) of the argument.
-                If Not DrawMainPalette.IsBusy Then DrawMainPalette.RunWorkerAsync(col2) Else PalettePending = col2
+                If Not DrawMainPalette.IsBusy Then DrawMainPalette.RunWorkerAsync(HSL) Else PalettePending = HSL
 
             Else
                 ' If the mouse has gone outside the z bar, set OnCursor to false
@@ -434,7 +434,7 @@ Public Class HLSPalette
 
         Dim HSL() As Double = ColourConverter.ColorToHSL(c)
         Dim RGB() As Integer = ColourConverter.ColorToRGB(c)
-        Dim HSB() As Double = ColourConverter.colortoHSB(c)
+        Dim HSB() As Double = ColourConverter.ColorToHSB(c)
 
         ' HSL is changed in place below, so this copy keeps the original hue for the complementary
         ' preview's text colour.
@@ -495,17 +495,17 @@ Public Class HLSPalette
             ' When growing, MaximumSize is set before Size; when shrinking, MinimumSize is set
             ' first. Size is clamped to the current limits, so the other order would not reach the
             ' new value.
-            Dim SiZ As New Size(420, 476)
-            Me.MaximumSize = SiZ
-            Me.Size = SiZ
-            Me.MinimumSize = SiZ
+            Dim NewSize As New Size(420, 476)
+            Me.MaximumSize = NewSize
+            Me.Size = NewSize
+            Me.MinimumSize = NewSize
             Me.Readouts.Show()
         Else
-            Dim SiZ As New Size(420, 418)
+            Dim NewSize As New Size(420, 418)
             Me.Readouts.Hide()
-            Me.MinimumSize = SiZ
-            Me.Size = SiZ
-            Me.MaximumSize = SiZ
+            Me.MinimumSize = NewSize
+            Me.Size = NewSize
+            Me.MaximumSize = NewSize
         End If
     End Sub
     '----------------------------------------------------------------------------------------
