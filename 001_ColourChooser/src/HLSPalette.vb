@@ -396,8 +396,7 @@ Public Class HLSPalette
         ' CInt(269.25) = 269.
         Dim Y As Integer = CInt(359 - 359 * HSL(1))
 
-        Dim Crosshair As Point = New Point(X, Y)
-        Return Crosshair
+        Return New Point(X, Y)
     End Function
     '----------------------------------------------------------------------------------------
     Private Sub NewColour(ByVal col As System.Drawing.Color)
