@@ -322,7 +322,7 @@ End Sub
 'Parameters:        boolean, true for actual move, false for a Test
 'Variables:         tempmatrix      holds translation data
 '                   DistX           Amount Region is moved on the X axis to snap to the grid
-'                   Disthy          Amount Region is moved on the Y axis to snap to the Grid
+'                   DistY          Amount Region is moved on the Y axis to snap to the Grid
 'Modules:           None
 'Return Value:      Position of drop on board (used for solver)
 Public Function SnaptoGrid(ByVal TestorMove As Boolean) As Point
@@ -330,24 +330,24 @@ Public Function SnaptoGrid(ByVal TestorMove As Boolean) As Point
     ' snaps from its old bounds.
     Dim tempmatrix As New Drawing2D.Matrix
     Dim DistX As Single
-    Dim Disthy As Single
+    Dim DistY As Single
 
     ' Translation Distance = ((Bounding Pos.X (ULHC) - offset on board) / scale) = how many blocks out (as a float) - the int part of that to get the distance actually dropped. 
     DistX = -(((_BlockBounds.X - _BoardArea.X) / _Scale) - CInt((_BlockBounds.X - _BoardArea.X) / _Scale))
-    Disthy = -(((_BlockBounds.Y - _BoardArea.Y) / _Scale) - CInt((_BlockBounds.Y - _BoardArea.Y) / _Scale))
+    DistY = -(((_BlockBounds.Y - _BoardArea.Y) / _Scale) - CInt((_BlockBounds.Y - _BoardArea.Y) / _Scale))
 
     'Translation Distance * scale
     DistX = _Scale * DistX
-    Disthy = _Scale * Disthy
+    DistY = _Scale * DistY
 
     ' With False nothing moves and the offset is only returned. GetRectangles uses this to preview
     ' where the tile would land.
     If TestorMove = True Then
-        tempmatrix.Translate(DistX, Disthy)
+        tempmatrix.Translate(DistX, DistY)
         Call TransformTiles(tempmatrix)
     End If
 
-    Return New Point(DistX, Disthy)
+    Return New Point(DistX, DistY)
 End Function
 
 'Discription: Rotates Tile using mouse position as centre
