@@ -532,9 +532,9 @@ Public Class HLSPalette
             g.FillRectangle(Brushes.Black, 10, 0 + SP, 30, 2) ' Top Cursor bar
             g.FillRectangle(Brushes.Black, 10, 10 + SP, 30, 2) ' Bottom cursor bar
 
-            ' The white ticks sit at row SP + SliderOffset. The 359-pixel bar is centred in the 370-pixel
-            ' box, so it starts about 5 pixels down. The ticks therefore line up with bar row SP,
-            ' the row GetZBarData samples.
+            ' The white ticks sit at row SP + SliderOffset. The 359-pixel bar is centred in the
+            ' 370-pixel box, so it starts about 5 pixels down. The ticks therefore line up with bar
+            ' row SP, the row GetZBarData samples.
             g.DrawLine(Pens.White, New Point(4, SliderOffset + SP), New Point(9, SliderOffset + SP))
             g.DrawLine(Pens.White, New Point(40, SliderOffset + SP), New Point(45, SliderOffset + SP))
 

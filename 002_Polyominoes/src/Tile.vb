@@ -322,7 +322,7 @@ End Sub
 'Parameters:        boolean, true for actual move, false for a Test
 'Variables:         tempmatrix      holds translation data
 '                   DistX           Amount Region is moved on the X axis to snap to the grid
-'                   DistY          Amount Region is moved on the Y axis to snap to the Grid
+'                   DistY           Amount Region is moved on the Y axis to snap to the Grid
 'Modules:           None
 'Return Value:      Position of drop on board (used for solver)
 Public Function SnaptoGrid(ByVal TestorMove As Boolean) As Point
